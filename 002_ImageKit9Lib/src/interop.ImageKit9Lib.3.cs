@@ -241,6 +241,49 @@ namespace ImageKit9Lib
         public virtual extern bool GetDpiVariant([MarshalAs(UnmanagedType.Struct)] ref object Xdpi, [MarshalAs(UnmanagedType.Struct)] ref object Ydpi);
         [DispId(0x2a)]
         public virtual extern bool DisplayImage();
+
+        // The events come from the control itself through its connection point.
+        public virtual extern event _IImageKitEvents_ClickEventHandler Click;
+        public virtual extern event _IImageKitEvents_DblClickEventHandler DblClick;
+        public virtual extern event _IImageKitEvents_KeyDownEventHandler KeyDown;
+        public virtual extern event _IImageKitEvents_KeyPressEventHandler KeyPress;
+        public virtual extern event _IImageKitEvents_KeyUpEventHandler KeyUp;
+        public virtual extern event _IImageKitEvents_MouseDownEventHandler MouseDown;
+        public virtual extern event _IImageKitEvents_MouseMoveEventHandler MouseMove;
+        public virtual extern event _IImageKitEvents_MouseUpEventHandler MouseUp;
+        public virtual extern event _IImageKitEvents_StartDispImageEventHandler StartDispImage;
+        public virtual extern event _IImageKitEvents_EndDispImageEventHandler EndDispImage;
+        public virtual extern event _IImageKitEvents_GetDragDropFileNameEventHandler GetDragDropFileName;
+        public virtual extern event _IImageKitEvents_ScrollDispImageEventHandler ScrollDispImage;
+        public virtual extern event _IImageKitEvents_MouseWheelUpImageEventHandler MouseWheelUpImage;
+        public virtual extern event _IImageKitEvents_MouseWheelDownImageEventHandler MouseWheelDownImage;
+        public virtual extern event _IImageKitEvents_MouseDownSelectLayerImageEventHandler MouseDownSelectLayerImage;
+        public virtual extern event _IImageKitEvents_MouseUpSelectLayerImageEventHandler MouseUpSelectLayerImage;
+        public virtual extern event _IImageKitEvents_MouseDownImageEventHandler MouseDownImage;
+        public virtual extern event _IImageKitEvents_MouseUpImageEventHandler MouseUpImage;
+        public virtual extern event _IImageKitEvents_MouseMoveImageEventHandler MouseMoveImage;
+        public virtual extern event _IImageKitEvents_ProgressEventHandler Progress;
+        public virtual extern event _IImageKitEvents_StartLoadEventHandler StartLoad;
+        public virtual extern event _IImageKitEvents_EndLoadEventHandler EndLoad;
+        public virtual extern event _IImageKitEvents_StartSaveEventHandler StartSave;
+        public virtual extern event _IImageKitEvents_EndSaveEventHandler EndSave;
+        public virtual extern event _IImageKitEvents_BeforeScanEventHandler BeforeScan;
+        public virtual extern event _IImageKitEvents_ScanningEventHandler Scanning;
+        public virtual extern event _IImageKitEvents_AfterScanEventHandler AfterScan;
+        public virtual extern event _IImageKitEvents_StartRasterToVectorEventHandler StartRasterToVector;
+        public virtual extern event _IImageKitEvents_EndRasterToVectorEventHandler EndRasterToVector;
+        public virtual extern event _IImageKitEvents_SelEditFuncEventHandler SelEditFunc;
+        public virtual extern event _IImageKitEvents_SelEditObjEventHandler SelEditObj;
+        public virtual extern event _IImageKitEvents_StartPopUpMenuEventHandler StartPopUpMenu;
+        public virtual extern event _IImageKitEvents_EndPopUpMenuEventHandler EndPopUpMenu;
+        public virtual extern event _IImageKitEvents_EditToolBarEventHandler EditToolBar;
+        public virtual extern event _IImageKitEvents_PanWindowEventHandler PanWindow;
+        public virtual extern event _IImageKitEvents_ClickOnPanWindowEventHandler ClickOnPanWindow;
+        public virtual extern event _IImageKitEvents_MagnifierMouseDownEventHandler MagnifierMouseDown;
+        public virtual extern event _IImageKitEvents_MagnifierMouseMoveEventHandler MagnifierMouseMove;
+        public virtual extern event _IImageKitEvents_MagnifierMouseUpEventHandler MagnifierMouseUp;
+        public virtual extern event _IImageKitEvents_StartVectorToRasterEventHandler StartVectorToRaster;
+        public virtual extern event _IImageKitEvents_EndVectorToRasterEventHandler EndVectorToRaster;
     }
 
     [Guid("289515CA-C8E5-4AD2-88AC-1167CD62164F")]
