@@ -1,0 +1,64 @@
+' Stand-in for AxImageKit9Lib.AxImageKit, the Windows Forms wrapper of the imaging ActiveX control.
+' The control itself is a Windows COM DLL that can't be had here; this stand-in holds only the
+' members the programs' forms call and does their file work for real: TIFF pages with
+' BitMiracle.LibTiff.NET, other raster files with System.Drawing.
+Imports System.ComponentModel
+
+Public Class AxImageKit
+    Inherits Control
+    Implements ISupportInitialize
+
+    ' Every image held in memory, by handle, shared by all the controls of the process.
+    Friend Shared ReadOnly Images As New Dictionary(Of Long, Bitmap)
+    Private Shared lastHandle As Long
+
+    Private heldHandle As Long
+    Private ReadOnly fileObject As AxFile
+
+    Public Sub New()
+        fileObject = New AxFile(Me)
+    End Sub
+
+    Public Property OcxState As AxHost.State
+    Public Property LayerNo As Integer
+    Public Property ImageKind As ImageKindConstants = ImageKindConstants.ikErrorImage
+
+    Public ReadOnly Property File As AxFile
+        Get
+            Return fileObject
+        End Get
+    End Property
+
+    ' The control's own image; setting 0 drops it from memory.
+    Public Property ImageHandle As Long
+        Get
+            Return heldHandle
+        End Get
+        Set(value As Long)
+            If value = 0 Then Images.Remove(heldHandle)
+            heldHandle = value
+        End Set
+    End Property
+
+    Friend ReadOnly Property Image As Bitmap
+        Get
+            Return If(Images.ContainsKey(heldHandle), Images(heldHandle), Nothing)
+        End Get
+    End Property
+
+    ' A load replaces the control's image with a new one under a new handle.
+    Friend Sub Hold(bmp As Bitmap)
+        Images.Remove(heldHandle)
+        heldHandle = 0
+        If bmp Is Nothing Then Exit Sub
+        lastHandle += 1
+        heldHandle = lastHandle
+        Images(heldHandle) = bmp
+    End Sub
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+    End Sub
+End Class

@@ -1,0 +1,93 @@
+' Starts the built programs under Mono as a user does, and writes and reads the TIFF files that
+' they work on.
+Imports System.Diagnostics
+
+Public Module Programs
+    ' A page as the tests tell pages apart: its size, its compression and its pixels.
+    Public Structure Page
+        Public Width As Integer
+        Public Height As Integer
+        Public Compression As Compression
+        Public Pixels As String
+    End Structure
+
+    ' bin/<configuration>/net48/<name>.exe of a program, built beside the tests.
+    Public Function ExePath(project As String, name As String) As String
+        Dim configuration = New IO.DirectoryInfo(AppContext.BaseDirectory).Parent.Name
+        Return IO.Path.GetFullPath(IO.Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..",
+                                             project, "src", "bin", configuration, "net48", name & ".exe"))
+    End Function
+
+    Public Function Start(exe As String, env As IDictionary(Of String, String), ParamArray args As String()) As Process
+        Dim info = New ProcessStartInfo("mono") With {.UseShellExecute = False}
+        info.ArgumentList.Add(exe)
+        For Each arg In args
+            info.ArgumentList.Add(arg)
+        Next
+        If env IsNot Nothing Then
+            For Each pair In env
+                info.Environment(pair.Key) = pair.Value
+            Next
+        End If
+        Return Process.Start(info)
+    End Function
+
+    Public Function ExitCode(program As Process) As Integer
+        If Not program.WaitForExit(60000) Then
+            program.Kill()
+            Assert.Fail("the program did not end")
+        End If
+        Return program.ExitCode
+    End Function
+
+    Public Function TempDir() As String
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "tifftests " & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(dir)
+        Return dir
+    End Function
+
+    ' A 1-bit TIFF with one page for each width x height, each with a diagonal line drawn.
+    Public Sub WriteTiff(file As String, compression As Compression, ParamArray sizes As Integer())
+        Using tif = Tiff.Open(file, "w")
+            For i = 0 To sizes.Length - 1 Step 2
+                Dim w = sizes(i), h = sizes(i + 1)
+                tif.SetField(TiffTag.IMAGEWIDTH, w)
+                tif.SetField(TiffTag.IMAGELENGTH, h)
+                tif.SetField(TiffTag.BITSPERSAMPLE, 1)
+                tif.SetField(TiffTag.SAMPLESPERPIXEL, 1)
+                tif.SetField(TiffTag.COMPRESSION, compression)
+                tif.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISWHITE)
+                tif.SetField(TiffTag.ROWSPERSTRIP, h)
+                tif.SetField(TiffTag.XRESOLUTION, 200.0)
+                tif.SetField(TiffTag.YRESOLUTION, 200.0)
+                tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
+                For y = 0 To h - 1
+                    Dim row((w + 7) \ 8 - 1) As Byte
+                    row((y Mod w) \ 8) = CByte(&H80 >> (y Mod 8))
+                    tif.WriteScanline(row, y)
+                Next
+                tif.WriteDirectory()
+            Next
+        End Using
+    End Sub
+
+    Public Function ReadPages(file As String) As List(Of Page)
+        Dim pages As New List(Of Page)
+        Using tif = Tiff.Open(file, "r")
+            Do
+                Dim pixels As New IO.MemoryStream
+                Dim row(tif.ScanlineSize() - 1) As Byte
+                Dim h = tif.GetField(TiffTag.IMAGELENGTH)(0).ToInt()
+                For y = 0 To h - 1
+                    tif.ReadScanline(row, y)
+                    pixels.Write(row, 0, row.Length)
+                Next
+                pages.Add(New Page With {
+                    .Width = tif.GetField(TiffTag.IMAGEWIDTH)(0).ToInt(), .Height = h,
+                    .Compression = CType(tif.GetField(TiffTag.COMPRESSION)(0).ToInt(), Compression),
+                    .Pixels = Convert.ToBase64String(pixels.ToArray())})
+            Loop While tif.ReadDirectory()
+        End Using
+        Return pages
+    End Function
+End Module
