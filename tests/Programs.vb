@@ -2,6 +2,9 @@
 ' they work on.
 Imports System.Diagnostics
 
+' The programs share one X display, so only one runs at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Module Programs
     ' A page as the tests tell pages apart: its size, its compression and its pixels.
     Public Structure Page
@@ -18,18 +21,42 @@ Public Module Programs
                                              project, "src", "bin", configuration, "net48", name & ".exe"))
     End Function
 
-    Public Function Start(exe As String, env As IDictionary(Of String, String), ParamArray args As String()) As Process
+    ' Starts a program under Mono with a HOME of its own, where Mono keeps its registry.
+    Public Function Start(exe As String, home As String, ParamArray args As String()) As Process
         Dim info = New ProcessStartInfo("mono") With {.UseShellExecute = False}
         info.ArgumentList.Add(exe)
         For Each arg In args
             info.ArgumentList.Add(arg)
         Next
-        If env IsNot Nothing Then
-            For Each pair In env
-                info.Environment(pair.Key) = pair.Value
-            Next
-        End If
+        info.Environment("HOME") = home
         Return Process.Start(info)
+    End Function
+
+    ' Clicks the visible X window named text: under Mono each control is a window named by its text.
+    Public Sub Click(text As String)
+        Dim deadline = DateTime.Now.AddSeconds(30)
+        Do
+            For Each id In Xdotool("search", "--onlyvisible", "--name", ".").Split(ControlChars.Lf, StringSplitOptions.RemoveEmptyEntries)
+                If Xdotool("getwindowname", id).TrimEnd() = text Then
+                    Xdotool("mousemove", "--window", id, "5", "5", "click", "1")
+                    Return
+                End If
+            Next
+            Assert.True(DateTime.Now < deadline, "no window " & text)
+            Threading.Thread.Sleep(300)
+        Loop
+    End Sub
+
+    Private Function Xdotool(ParamArray args As String()) As String
+        Dim info = New ProcessStartInfo("xdotool") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        For Each arg In args
+            info.ArgumentList.Add(arg)
+        Next
+        Using tool = Process.Start(info)
+            Dim output = tool.StandardOutput.ReadToEnd()
+            tool.WaitForExit()
+            Return output
+        End Using
     End Function
 
     Public Function ExitCode(program As Process) As Integer

@@ -14,7 +14,7 @@ Public Class Project1Tests
         Dim before = ReadPages(orgFile)
         Dim added = ReadPages(apndFile)(0)
 
-        Assert.Equal(1, ExitCode(Start(ExePath("003_Project1", "Project1"), Nothing, orgFile, apndFile)))
+        Assert.Equal(1, ExitCode(Start(ExePath("003_Project1", "Project1"), dir, orgFile, apndFile)))
 
         Dim after = ReadPages(orgFile)
         Assert.Equal(3, after.Count)

@@ -12,7 +12,7 @@ Public Class fmMain
         If ImageKit1.File.OpenFileDialog = False Then Exit Sub
 
         ImageKit1.File.LoadFile()
-        If ImageKit1.ImageKind <> ImageKindConstants.MPIC_KIND_RASTER Then
+        If ImageKit1.ImageKind <> ImageKindConstants.ikRasterImage Then
             MsgBox("ラスタイメージを読み込んでください")
             Exit Sub
         End If
@@ -20,6 +20,17 @@ Public Class fmMain
         ImageKit1.Display()
 
         ImageKitEnable = True
+
+    End Sub
+
+    Private Sub Command2_Click(eventSender As Object, eventArgs As EventArgs) Handles Command2.Click
+        Dim savetyp As Integer
+
+        ImageKit1.File.GetImageFileType()
+        savetyp = getSaveTyp(ImageKit1.File.FileType)
+        If ImageKit1.File.SaveFileDialog = False Then Exit Sub
+
+        ImageKit1.File.SaveFile(savetyp)
 
     End Sub
 
@@ -54,10 +65,12 @@ Public Class fmMain
                 Loop Until (args(argc).EndsWith(""""))
                 infile = infile & args(argc)
                 infile = infile.Substring(1, infile.Length - 2)
+            Else
+                infile = args(1)
             End If
             ImageKit1.File.FileName = infile
             rtn = ImageKit1.File.LoadFile()
-            If ImageKit1.ImageKind <> ImageKindConstants.MPIC_KIND_RASTER Then End
+            If ImageKit1.ImageKind <> ImageKindConstants.ikRasterImage Then End
 
             rtn = ImageKit1.File.GetImageFileType
             Select Case (ImageKit1.File.FileType)
@@ -118,19 +131,19 @@ Public Class fmMain
 
         PAGES.Text = maxpagenum
 
-        If ImageKit1.File.FileType = FileTypeConstants.MPIC_FTYPE_UNKNOWN Then
+        If ImageKit1.File.FileType = 0 Then
             MsgBox("未対応のラスタイメージです。", MsgBoxStyle.Critical)
             System.Environment.Exit(0)
             End
         End If
 
-        If ImageKit1.ImageKind <> ImageKindConstants.MPIC_KIND_RASTER Then
+        If ImageKit1.ImageKind <> ImageKindConstants.ikRasterImage Then
             MsgBox("ラスタイメージを読み込んでください", MsgBoxStyle.Critical)
             System.Environment.Exit(0)
             End
         End If
-        ImageKit1.StretchMode = StretchModeConstants.MPIC_STM_FIT
-        ImageKit1.Display(DispModeConstants.MPIC_DPM_FITRESIZE)
+        ImageKit1.StretchMode = StretchModeConstants.ikRefineImage
+        ImageKit1.Display(DispModeConstants.ikScale)
         ImageKitEnable = True
         If args(0).StartsWith("1") Then
             B_OPEN.Visible = True
@@ -159,7 +172,7 @@ Public Class fmMain
         ImageKit1.Visible = False
         ImageKit1.File.LoadFile()
         ImageKit1.Visible = True
-        ImageKit1.Display(DispModeConstants.MPIC_DPM_FITRESIZE)
+        ImageKit1.Display(DispModeConstants.ikScale)
 
     End Sub
 
@@ -323,10 +336,10 @@ Public Class fmMain
         ' onto infile.
         If (page = maxpagenum) And (overwritemode = 0) Then
             ImageKit1.File.FileName = outfile
+            ImageKit1.File.LoadPage = 0
             ImageKit1.File.GetImageFileType()
             loadtyp = ImageKit1.File.FileType
             savetyp = loadtyp - 3
-            ImageKit1.File.LoadPage = 0
             ImageKit1.ImageHandle = 0
             ImageKit1.LayerNo = -1
             ImageKit1.Visible = False
@@ -362,10 +375,10 @@ Public Class fmMain
         ' mode, page file 0 is also dropped.
         If (page = 0) Then
             ImageKit1.File.FileName = outfile
+            ImageKit1.File.LoadPage = 0
             ImageKit1.File.GetImageFileType()
             loadtyp = ImageKit1.File.FileType
             savetyp = loadtyp - 3
-            ImageKit1.File.LoadPage = 0
             ImageKit1.LayerNo = -1
             ImageKit1.File.LoadFile()
 
@@ -384,12 +397,12 @@ Public Class fmMain
             For i = startpage To maxpagenum - 1
                 blkfilename = filebasename & "$$$" & Str(i) & ".tmp"
                 ImageKit1.File.FileName = blkfilename
+                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.GetImageFileType()
                 loadtyp = ImageKit1.File.FileType
                 savetyp = loadtyp - 3
                 ImageKit1.LayerNo = -1
                 ImageKit1.ImageHandle = 0
-                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.LoadFile()
 
                 ImageKit1.File.FileName = tmpfilename
@@ -409,11 +422,11 @@ Public Class fmMain
             For i = 1 To page - 1
                 blkfilename = filebasename & "$$$" & Str(i) & ".tmp"
                 ImageKit1.File.FileName = blkfilename
+                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.GetImageFileType()
                 loadtyp = ImageKit1.File.FileType
                 savetyp = loadtyp - 3
                 ImageKit1.LayerNo = -1
-                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.LoadFile()
 
                 ImageKit1.File.FileName = tmpfilename
@@ -427,11 +440,11 @@ Public Class fmMain
             Next
 
             ImageKit1.File.FileName = outfile
+            ImageKit1.File.LoadPage = 0
             ImageKit1.File.GetImageFileType()
             loadtyp = ImageKit1.File.FileType
             savetyp = loadtyp - 3
             ImageKit1.LayerNo = -1
-            ImageKit1.File.LoadPage = 0
             ImageKit1.File.LoadFile()
 
             ImageKit1.File.FileName = tmpfilename
@@ -454,12 +467,12 @@ Public Class fmMain
             For i = startpage To maxpagenum - 1
                 blkfilename = filebasename & "$$$" & Str(i) & ".tmp"
                 ImageKit1.File.FileName = blkfilename
+                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.GetImageFileType()
                 loadtyp = ImageKit1.File.FileType
                 savetyp = loadtyp - 3
 
                 ImageKit1.LayerNo = -1
-                ImageKit1.File.LoadPage = 0
                 ImageKit1.File.LoadFile()
 
                 ImageKit1.File.FileName = tmpfilename
@@ -483,7 +496,7 @@ Public Class fmMain
         ' Refitting is skipped until the flag is set, which happens only after a raster image has
         ' been displayed.
         If ImageKitEnable Then
-            ImageKit1.Display(DispModeConstants.MPIC_DPM_FITRESIZE)
+            ImageKit1.Display(DispModeConstants.ikScale)
         End If
 
     End Sub

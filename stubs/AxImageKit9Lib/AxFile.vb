@@ -16,6 +16,22 @@ Public Class AxFile
     Public Property FileType As FileTypeConstants
     Public Property FileMaxPage As Integer
 
+    Public Function OpenFileDialog() As Boolean
+        Return AskFileName(New Windows.Forms.OpenFileDialog())
+    End Function
+
+    Public Function SaveFileDialog() As Boolean
+        Return AskFileName(New Windows.Forms.SaveFileDialog())
+    End Function
+
+    Private Function AskFileName(dialog As FileDialog) As Boolean
+        Using dialog
+            If dialog.ShowDialog() <> DialogResult.OK Then Return False
+            FileName = dialog.FileName
+        End Using
+        Return True
+    End Function
+
     ' Reads FileName's header; a TIFF is typed by the compression of page LoadPage.
     Public Function GetImageFileType() As Boolean
         FileType = 0

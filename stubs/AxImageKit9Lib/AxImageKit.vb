@@ -13,6 +13,8 @@ Public Class AxImageKit
     Private Shared lastHandle As Long
 
     Private heldHandle As Long
+    Private shownImage As Bitmap
+    Private shownArea As Rectangle
     Private ReadOnly fileObject As AxFile
 
     Public Sub New()
@@ -22,6 +24,7 @@ Public Class AxImageKit
     Public Property OcxState As AxHost.State
     Public Property LayerNo As Integer
     Public Property ImageKind As ImageKindConstants = ImageKindConstants.ikErrorImage
+    Public Property StretchMode As StretchModeConstants
 
     Public ReadOnly Property File As AxFile
         Get
@@ -54,6 +57,23 @@ Public Class AxImageKit
         lastHandle += 1
         heldHandle = lastHandle
         Images(heldHandle) = bmp
+    End Sub
+
+    ' Paints the image scaled to fit the control as it is now, keeping its aspect.
+    Public Function Display(Optional DispMode As DispModeConstants = DispModeConstants.ikScale) As Boolean
+        shownImage = Image
+        If shownImage IsNot Nothing Then
+            Dim scale = Math.Min(ClientSize.Width / shownImage.Width, ClientSize.Height / shownImage.Height)
+            Dim w = CInt(shownImage.Width * scale), h = CInt(shownImage.Height * scale)
+            shownArea = New Rectangle((ClientSize.Width - w) \ 2, (ClientSize.Height - h) \ 2, w, h)
+        End If
+        Invalidate()
+        Return shownImage IsNot Nothing
+    End Function
+
+    Protected Overrides Sub OnPaint(e As PaintEventArgs)
+        If shownImage IsNot Nothing Then e.Graphics.DrawImage(shownImage, shownArea)
+        MyBase.OnPaint(e)
     End Sub
 
     Public Sub BeginInit() Implements ISupportInitialize.BeginInit
