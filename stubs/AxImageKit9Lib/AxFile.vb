@@ -37,10 +37,7 @@ Public Class AxFile
         FileType = 0
         FileMaxPage = 0
         If Not IO.File.Exists(FileName) Then Return False
-        Dim head(43) As Byte
-        Using s = IO.File.OpenRead(FileName)
-            s.Read(head, 0, head.Length)
-        End Using
+        Dim head = ReadHead()
         If IsTiff(head) Then
             Using tif = Tiff.Open(FileName, "r")
                 If tif Is Nothing Then Return False
@@ -71,18 +68,18 @@ Public Class AxFile
         owner.Hold(Nothing)
         owner.ImageKind = ImageKindConstants.ikErrorImage
         If Not IO.File.Exists(FileName) Then Return False
-        Dim bytes = IO.File.ReadAllBytes(FileName)
+        Dim head = ReadHead()
         Dim bmp As Bitmap = Nothing
-        If IsTiff(bytes) Then
+        If IsTiff(head) Then
             bmp = ReadTiffPage()
         Else
-            Select Case OtherFileType(bytes)
+            Select Case OtherFileType(head)
                 Case FileTypeConstants.ikFileTypeWMF
                     owner.ImageKind = ImageKindConstants.ikVectorWMF
                 Case FileTypeConstants.ikFileTypeEMF
                     owner.ImageKind = ImageKindConstants.ikVectorEMF
                 Case Is <> 0
-                    Using src = New Bitmap(New IO.MemoryStream(bytes))
+                    Using src = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(FileName)))
                         bmp = If(src.PixelFormat = PixelFormat.Format1bppIndexed,
                             New Bitmap(src), src.Clone(New Rectangle(Point.Empty, src.Size), PixelFormat.Format24bppRgb))
                         bmp.SetResolution(src.HorizontalResolution, src.VerticalResolution)
@@ -98,8 +95,8 @@ Public Class AxFile
     ' Writes the image with that handle (0: the control's own) as a TIFF of save type 5 to 11: a new
     ' last page of FileName where TiffAppend is set and the file exists, else a new one-page file.
     Public Function SaveFile(Val As SaveFileConstants, Optional ImageHandle As Long = 0) As Boolean
-        Dim bmp = If(ImageHandle = 0, owner.Image,
-            If(AxImageKit.Images.ContainsKey(ImageHandle), AxImageKit.Images(ImageHandle), Nothing))
+        Dim bmp As Bitmap = Nothing
+        AxImageKit.Images.TryGetValue(If(ImageHandle = 0, owner.ImageHandle, ImageHandle), bmp)
         If bmp Is Nothing OrElse Val < SaveFileConstants.ikSaveTIFFNoncompressed OrElse Val > SaveFileConstants.ikSaveTIFFLZW Then Return False
         Dim oneBit = bmp.PixelFormat = PixelFormat.Format1bppIndexed
         If Not oneBit AndAlso Val >= SaveFileConstants.ikSaveTIFFCcittrle AndAlso Val <= SaveFileConstants.ikSaveTIFFGroup4 Then Return False
@@ -193,14 +190,22 @@ Public Class AxFile
         End Using
     End Function
 
+    ' The first 44 bytes of FileName, zeros past its end: enough for each signature below.
+    Private Function ReadHead() As Byte()
+        Dim head(43) As Byte
+        Using stream = IO.File.OpenRead(FileName)
+            stream.Read(head, 0, head.Length)
+        End Using
+        Return head
+    End Function
+
     Private Shared Function IsTiff(head As Byte()) As Boolean
-        Return head.Length >= 4 AndAlso ((head(0) = &H49 AndAlso head(1) = &H49 AndAlso head(2) = 42 AndAlso head(3) = 0) OrElse
-                                         (head(0) = &H4D AndAlso head(1) = &H4D AndAlso head(2) = 0 AndAlso head(3) = 42))
+        Return (head(0) = &H49 AndAlso head(1) = &H49 AndAlso head(2) = 42 AndAlso head(3) = 0) OrElse
+               (head(0) = &H4D AndAlso head(1) = &H4D AndAlso head(2) = 0 AndAlso head(3) = 42)
     End Function
 
     ' The file type of a file that isn't a TIFF, by its signature; 0 where it is none of these.
     Private Shared Function OtherFileType(head As Byte()) As FileTypeConstants
-        If head.Length < 44 Then ReDim Preserve head(43)
         Dim sig = System.Text.Encoding.ASCII.GetString(head, 0, 44)
         If sig.StartsWith("BM") Then Return FileTypeConstants.ikFileTypeBMP
         If head(0) = &HFF AndAlso head(1) = &HD8 Then Return FileTypeConstants.ikFileTypeJPEG

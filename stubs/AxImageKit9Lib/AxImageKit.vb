@@ -43,12 +43,6 @@ Public Class AxImageKit
         End Set
     End Property
 
-    Friend ReadOnly Property Image As Bitmap
-        Get
-            Return If(Images.ContainsKey(heldHandle), Images(heldHandle), Nothing)
-        End Get
-    End Property
-
     ' A load replaces the control's image with a new one under a new handle.
     Friend Sub Hold(bmp As Bitmap)
         Images.Remove(heldHandle)
@@ -61,7 +55,8 @@ Public Class AxImageKit
 
     ' Paints the image scaled to fit the control as it is now, keeping its aspect.
     Public Function Display(Optional DispMode As DispModeConstants = DispModeConstants.ikScale) As Boolean
-        shownImage = Image
+        shownImage = Nothing
+        Images.TryGetValue(heldHandle, shownImage)
         If shownImage IsNot Nothing Then
             Dim scale = Math.Min(ClientSize.Width / shownImage.Width, ClientSize.Height / shownImage.Height)
             Dim w = CInt(shownImage.Width * scale), h = CInt(shownImage.Height * scale)
