@@ -3,8 +3,9 @@ Public Class EstiffmgrTests
     Implements IDisposable
 
     Private ReadOnly dir As String = TempDir()
-    Private ReadOnly infile As String = IO.Path.Combine(dir, "in.tif")
-    Private ReadOnly outfile As String = IO.Path.Combine(dir, "out.tif")
+    ' Quoted paths that hold spaces are rejoined by the program.
+    Private ReadOnly infile As String = IO.Path.Combine(dir, "in  put.tif")
+    Private ReadOnly outfile As String = IO.Path.Combine(dir, "out put.tif")
 
     Public Sub New()
         WriteTiff(infile, Compression.CCITTFAX4, 100, 50, 120, 60, 140, 70)
@@ -23,14 +24,17 @@ Public Class EstiffmgrTests
         Return ExitCode(program)
     End Function
 
-    <Fact>
-    Public Sub QuietModeRewritesInfileAsGroup4()
-        WriteTiff(infile, Compression.LZW, 100, 50)
-        Dim before = ReadPages(infile)(0)
+    <Theory>
+    <InlineData("in.tif")>
+    <InlineData("in  put.tif")>
+    Public Sub QuietModeRewritesInfileAsGroup4(name As String)
+        Dim file = IO.Path.Combine(dir, name)
+        WriteTiff(file, Compression.LZW, 100, 50)
+        Dim before = ReadPages(file)(0)
 
-        Run({"0", infile})
+        Run({"0", file})
 
-        Assert.Equal({New Page With {.Width = 100, .Height = 50, .Compression = Compression.CCITTFAX4, .Pixels = before.Pixels}}, ReadPages(infile))
+        Assert.Equal({New Page With {.Width = 100, .Height = 50, .Compression = Compression.CCITTFAX4, .Pixels = before.Pixels}}, ReadPages(file))
     End Sub
 
     <Fact>

@@ -68,7 +68,7 @@ Public Module Programs
     End Function
 
     Public Function TempDir() As String
-        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "tifftests " & Guid.NewGuid().ToString("N"))
+        Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "tifftests-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
         Return dir
     End Function
