@@ -102,14 +102,8 @@ Public Class AxFile
         If Not oneBit AndAlso Val >= SaveFileConstants.ikSaveTIFFCcittrle AndAlso Val <= SaveFileConstants.ikSaveTIFFGroup4 Then Return False
         Dim compressions = {Compression.NONE, Compression.CCITTRLE, Compression.CCITTFAX3, Compression.CCITTFAX3,
                             Compression.CCITTFAX4, Compression.PACKBITS, Compression.LZW}
-        Dim data = bmp.LockBits(New Rectangle(Point.Empty, bmp.Size), ImageLockMode.ReadOnly,
-                                If(oneBit, PixelFormat.Format1bppIndexed, PixelFormat.Format24bppRgb))
-        Dim row(data.Stride - 1) As Byte
         Using tif = Tiff.Open(FileName, If(TiffAppend AndAlso IO.File.Exists(FileName), "a", "w"))
-            If tif Is Nothing Then
-                bmp.UnlockBits(data)
-                Return False
-            End If
+            If tif Is Nothing Then Return False
             tif.SetField(TiffTag.IMAGEWIDTH, bmp.Width)
             tif.SetField(TiffTag.IMAGELENGTH, bmp.Height)
             tif.SetField(TiffTag.COMPRESSION, compressions(Val - SaveFileConstants.ikSaveTIFFNoncompressed))
@@ -129,6 +123,9 @@ Public Class AxFile
                 tif.SetField(TiffTag.SAMPLESPERPIXEL, 3)
                 tif.SetField(TiffTag.PHOTOMETRIC, Photometric.RGB)
             End If
+            Dim data = bmp.LockBits(New Rectangle(Point.Empty, bmp.Size), ImageLockMode.ReadOnly,
+                                    If(oneBit, PixelFormat.Format1bppIndexed, PixelFormat.Format24bppRgb))
+            Dim row(data.Stride - 1) As Byte
             For y = 0 To bmp.Height - 1
                 Marshal.Copy(data.Scan0 + y * data.Stride, row, 0, row.Length)
                 If Not oneBit Then
