@@ -80,9 +80,26 @@ Public Class AxFile
                     owner.ImageKind = ImageKindConstants.ikVectorEMF
                 Case Is <> 0
                     Using src = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(FileName)))
-                        bmp = If(src.PixelFormat = PixelFormat.Format1bppIndexed,
-                            New Bitmap(src), src.Clone(New Rectangle(Point.Empty, src.Size), PixelFormat.Format24bppRgb))
-                        bmp.SetResolution(src.HorizontalResolution, src.VerticalResolution)
+                        Dim colours = src.Palette.Entries
+                        If colours.Length = 2 Then
+                            ' A 1-bit image, which GDI+ may have widened (a GIF to 8 bits), pixel by pixel.
+                            bmp = New Bitmap(src.Width, src.Height, PixelFormat.Format1bppIndexed)
+                            Dim pal = bmp.Palette
+                            colours.CopyTo(pal.Entries, 0)
+                            bmp.Palette = pal
+                            Dim data = bmp.LockBits(New Rectangle(Point.Empty, src.Size), ImageLockMode.WriteOnly, PixelFormat.Format1bppIndexed)
+                            For y = 0 To src.Height - 1
+                                Dim row(data.Stride - 1) As Byte
+                                For x = 0 To src.Width - 1
+                                    If src.GetPixel(x, y).ToArgb() <> colours(0).ToArgb() Then row(x \ 8) = row(x \ 8) Or CByte(&H80 >> (x Mod 8))
+                                Next
+                                Marshal.Copy(row, 0, data.Scan0 + y * data.Stride, row.Length)
+                            Next
+                            bmp.UnlockBits(data)
+                        Else
+                            bmp = src.Clone(New Rectangle(Point.Empty, src.Size), PixelFormat.Format24bppRgb)
+                        End If
+                        If src.HorizontalResolution > 0 AndAlso src.VerticalResolution > 0 Then bmp.SetResolution(src.HorizontalResolution, src.VerticalResolution)
                     End Using
             End Select
         End If
@@ -110,9 +127,12 @@ Public Class AxFile
             If Val = SaveFileConstants.ikSaveTIFFGroup3_2D Then tif.SetField(TiffTag.T4OPTIONS, Group3Opt.ENCODING2D)
             tif.SetField(TiffTag.PLANARCONFIG, PlanarConfig.CONTIG)
             tif.SetField(TiffTag.ROWSPERSTRIP, bmp.Height)
-            tif.SetField(TiffTag.XRESOLUTION, bmp.HorizontalResolution)
-            tif.SetField(TiffTag.YRESOLUTION, bmp.VerticalResolution)
-            tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
+            ' Under Mono an image made with no resolution has one of 0, which a TIFF can't hold.
+            If bmp.HorizontalResolution > 0 AndAlso bmp.VerticalResolution > 0 Then
+                tif.SetField(TiffTag.XRESOLUTION, bmp.HorizontalResolution)
+                tif.SetField(TiffTag.YRESOLUTION, bmp.VerticalResolution)
+                tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
+            End If
             If oneBit Then
                 tif.SetField(TiffTag.BITSPERSAMPLE, 1)
                 tif.SetField(TiffTag.SAMPLESPERPIXEL, 1)
