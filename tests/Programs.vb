@@ -73,7 +73,8 @@ Public Module Programs
         Return dir
     End Function
 
-    ' A 1-bit TIFF with one page for each width x height, each with a diagonal line drawn.
+    ' A 1-bit TIFF with one page for each width x height, each with a diagonal line drawn, and with
+    ' no resolution, as many programs write them.
     Public Sub WriteTiff(file As String, compression As Compression, ParamArray sizes As Integer())
         Using tif = Tiff.Open(file, "w")
             For i = 0 To sizes.Length - 1 Step 2
@@ -85,15 +86,29 @@ Public Module Programs
                 tif.SetField(TiffTag.COMPRESSION, compression)
                 tif.SetField(TiffTag.PHOTOMETRIC, Photometric.MINISWHITE)
                 tif.SetField(TiffTag.ROWSPERSTRIP, h)
-                tif.SetField(TiffTag.XRESOLUTION, 200.0)
-                tif.SetField(TiffTag.YRESOLUTION, 200.0)
-                tif.SetField(TiffTag.RESOLUTIONUNIT, ResUnit.INCH)
                 For y = 0 To h - 1
                     Dim row((w + 7) \ 8 - 1) As Byte
                     row((y Mod w) \ 8) = CByte(&H80 >> (y Mod 8))
                     tif.WriteScanline(row, y)
                 Next
                 tif.WriteDirectory()
+            Next
+        End Using
+    End Sub
+
+    ' A 1-bit page of WriteTiff's as a BMP with no resolution, index 1 black as in the TIFF.
+    Public Sub WriteBmp(file As String, page As Page)
+        Dim pixels = Convert.FromBase64String(page.Pixels)
+        Dim rowBytes = pixels.Length \ page.Height, stride = ((rowBytes + 3) \ 4) * 4
+        Using bmp = New IO.BinaryWriter(IO.File.Create(file))
+            bmp.Write(New Byte() {&H42, &H4D})
+            bmp.Write(62 + stride * page.Height) : bmp.Write(0) : bmp.Write(62)
+            bmp.Write(40) : bmp.Write(page.Width) : bmp.Write(page.Height) : bmp.Write(1S) : bmp.Write(1S)
+            bmp.Write(0) : bmp.Write(stride * page.Height) : bmp.Write(0) : bmp.Write(0) : bmp.Write(2) : bmp.Write(0)
+            bmp.Write(&HFFFFFF) : bmp.Write(0)
+            For y = page.Height - 1 To 0 Step -1
+                bmp.Write(pixels, y * rowBytes, rowBytes)
+                bmp.Write(New Byte(stride - 1) {}, 0, stride - rowBytes)
             Next
         End Using
     End Sub

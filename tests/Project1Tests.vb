@@ -1,9 +1,11 @@
 Public Class Project1Tests
     ' Project1.exe orgFile apndFile appends page 1 of apndFile to orgFile as a Group 4 page, since
-    ' orgFile is Group 4; the second case takes the rejoining of quoted paths that hold spaces.
+    ' orgFile is Group 4; the second case takes the rejoining of quoted paths that hold spaces, the
+    ' third a 1-bit image that isn't a TIFF.
     <Theory>
     <InlineData("org.tif", "apnd.tif")>
     <InlineData("a  b/o r g.tif", "c d/ap nd.tif")>
+    <InlineData("org.tif", "apnd.bmp")>
     Public Sub AppendsFirstPageOfImageAsLastPage(orgName As String, apndName As String)
         Dim dir = TempDir()
         Dim orgFile = IO.Path.Combine(dir, orgName), apndFile = IO.Path.Combine(dir, apndName)
@@ -13,6 +15,7 @@ Public Class Project1Tests
         WriteTiff(apndFile, Compression.NONE, 80, 40, 90, 45)
         Dim before = ReadPages(orgFile)
         Dim added = ReadPages(apndFile)(0)
+        If apndName.EndsWith(".bmp") Then WriteBmp(apndFile, added)
 
         Assert.Equal(1, ExitCode(Start(ExePath("003_Project1", "Project1"), dir, orgFile, apndFile)))
 
