@@ -83,19 +83,13 @@ Public Class AxFile
                         Dim colours = src.Palette.Entries
                         If colours.Length = 2 Then
                             ' A 1-bit image, which GDI+ may have widened (a GIF to 8 bits), pixel by pixel.
-                            bmp = New Bitmap(src.Width, src.Height, PixelFormat.Format1bppIndexed)
-                            Dim pal = bmp.Palette
-                            colours.CopyTo(pal.Entries, 0)
-                            bmp.Palette = pal
-                            Dim data = bmp.LockBits(New Rectangle(Point.Empty, src.Size), ImageLockMode.WriteOnly, PixelFormat.Format1bppIndexed)
-                            For y = 0 To src.Height - 1
-                                Dim row(data.Stride - 1) As Byte
-                                For x = 0 To src.Width - 1
-                                    If src.GetPixel(x, y).ToArgb() <> colours(0).ToArgb() Then row(x \ 8) = row(x \ 8) Or CByte(&H80 >> (x Mod 8))
-                                Next
-                                Marshal.Copy(row, 0, data.Scan0 + y * data.Stride, row.Length)
-                            Next
-                            bmp.UnlockBits(data)
+                            bmp = OneBitBitmap(src.Width, src.Height, colours(0), colours(1),
+                                Sub(row, y)
+                                    Array.Clear(row, 0, row.Length)
+                                    For x = 0 To src.Width - 1
+                                        If src.GetPixel(x, y).ToArgb() <> colours(0).ToArgb() Then row(x \ 8) = row(x \ 8) Or CByte(&H80 >> (x Mod 8))
+                                    Next
+                                End Sub)
                         Else
                             bmp = src.Clone(New Rectangle(Point.Empty, src.Size), PixelFormat.Format24bppRgb)
                         End If
@@ -172,20 +166,10 @@ Public Class AxFile
             Dim samples = tif.GetFieldDefaulted(TiffTag.SAMPLESPERPIXEL)(0).ToInt()
             Dim bmp As Bitmap
             If bits = 1 AndAlso samples = 1 Then
-                bmp = New Bitmap(w, h, PixelFormat.Format1bppIndexed)
-                Dim pal = bmp.Palette
                 Dim photo = tif.GetField(TiffTag.PHOTOMETRIC)
                 Dim minIsWhite = photo IsNot Nothing AndAlso photo(0).ToInt() = Photometric.MINISWHITE
-                pal.Entries(0) = If(minIsWhite, Color.White, Color.Black)
-                pal.Entries(1) = If(minIsWhite, Color.Black, Color.White)
-                bmp.Palette = pal
-                Dim data = bmp.LockBits(New Rectangle(0, 0, w, h), ImageLockMode.WriteOnly, PixelFormat.Format1bppIndexed)
-                Dim row(tif.ScanlineSize() - 1) As Byte
-                For y = 0 To h - 1
-                    tif.ReadScanline(row, y)
-                    Marshal.Copy(row, 0, data.Scan0 + y * data.Stride, Math.Min(row.Length, data.Stride))
-                Next
-                bmp.UnlockBits(data)
+                bmp = OneBitBitmap(w, h, If(minIsWhite, Color.White, Color.Black), If(minIsWhite, Color.Black, Color.White),
+                                   Sub(row, y) tif.ReadScanline(row, y))
             Else
                 Dim raster(w * h - 1) As Integer
                 If Not tif.ReadRGBAImageOriented(w, h, raster, BitMiracle.LibTiff.Classic.Orientation.TOPLEFT) Then Return Nothing
@@ -205,6 +189,24 @@ Public Class AxFile
             If xres IsNot Nothing AndAlso yres IsNot Nothing Then bmp.SetResolution(xres(0).ToFloat(), yres(0).ToFloat())
             Return bmp
         End Using
+    End Function
+
+    ' A 1-bit bitmap of index 0 and 1 in those colours, each row's bits filled by fillRow(row, y).
+    Private Shared Function OneBitBitmap(w As Integer, h As Integer, colour0 As Color, colour1 As Color,
+                                         fillRow As Action(Of Byte(), Integer)) As Bitmap
+        Dim bmp = New Bitmap(w, h, PixelFormat.Format1bppIndexed)
+        Dim pal = bmp.Palette
+        pal.Entries(0) = colour0
+        pal.Entries(1) = colour1
+        bmp.Palette = pal
+        Dim data = bmp.LockBits(New Rectangle(0, 0, w, h), ImageLockMode.WriteOnly, PixelFormat.Format1bppIndexed)
+        Dim row(data.Stride - 1) As Byte
+        For y = 0 To h - 1
+            fillRow(row, y)
+            Marshal.Copy(row, 0, data.Scan0 + y * data.Stride, row.Length)
+        Next
+        bmp.UnlockBits(data)
+        Return bmp
     End Function
 
     ' The first 44 bytes of FileName, zeros past its end: enough for each signature below.
