@@ -25,4 +25,17 @@ Public Class Project1Tests
         Assert.Equal(New Page With {.Width = 80, .Height = 40, .Compression = Compression.CCITTFAX4, .Pixels = added.Pixels}, after(2))
         IO.Directory.Delete(dir, True)
     End Sub
+
+    <Fact>
+    Public Sub EndsWithZeroAndOrgFileAsItWasWhenApndFileIsMissing()
+        Dim dir = TempDir()
+        Dim orgFile = IO.Path.Combine(dir, "org.tif")
+        WriteTiff(orgFile, Compression.CCITTFAX4, 100, 50)
+        Dim before = ReadPages(orgFile)
+
+        Assert.Equal(0, ExitCode(Start(ExePath("003_Project1", "Project1"), dir, orgFile, IO.Path.Combine(dir, "apnd.tif"))))
+
+        Assert.Equal(before, ReadPages(orgFile))
+        IO.Directory.Delete(dir, True)
+    End Sub
 End Class

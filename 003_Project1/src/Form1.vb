@@ -105,6 +105,8 @@ Partial Friend Class Form1
 
         End If
 
+        If i >= split.Length Then System.Environment.Exit(0)
+
         '書込みファイル名設定
         If split(i).StartsWith("""") And split(i).EndsWith("""") Then '"で始まり、"で終わっている
 
@@ -132,6 +134,7 @@ Partial Friend Class Form1
         AxImageKit1.LayerNo = -1
         AxImageKit1.File.LoadPage = 0
         iret = AxImageKit1.File.LoadFile(ImageKit9Lib.LoadFileConstants.ikLoad)
+        If iret = 0 Then System.Environment.Exit(0)
 
         AxImageKit2.File.FileName = orgFile
         ' Must be set before SaveFile so the image goes in as a new page of orgFile.
@@ -145,7 +148,9 @@ Partial Friend Class Form1
 
         iret = AxImageKit2.File.SaveFile(getSaveTyp(typ), AxImageKit1.ImageHandle)
 
-        ' Exits from Load, so the form is never shown; the exit code is 1 whatever iret holds.
+        ' Exits from Load, so the form is never shown; the exit code is 1 once the page is appended,
+        ' 0 when it can't be loaded or saved.
+        If iret = 0 Then System.Environment.Exit(0)
         System.Environment.Exit(1)
     End Sub
 
