@@ -59,6 +59,20 @@ Public Class EstiffmgrTests
         Assert.Equal({pages(1)}, ReadPages(outfile))
     End Sub
 
+    <Fact>
+    Public Sub PagePickerSavesThePageTypedInItsBox()
+        Dim pages = ReadPages(infile)
+        Dim program = Start(ExePath("001_ESTIFFMGR", "ESTIFFMGR"), dir, "1", infile, outfile)
+
+        ' The page box, named by its first text; a letter typed after the number is passed over.
+        Click("1")
+        Press("End", "BackSpace", "3", "a")
+        Click("開く")
+
+        Assert.Equal(1, ExitCode(program))
+        Assert.Equal({pages(2)}, ReadPages(outfile))
+    End Sub
+
     ' The pages of infile after the edit, by their index before it, and N for outfile's image.
     <Theory>
     <InlineData("＞ 上書き", "0N2")>
@@ -72,6 +86,21 @@ Public Class EstiffmgrTests
         Assert.Equal(1, Run({"2", infile, outfile}, clicks.Split(" "c)))
 
         Assert.Equal(expected.Select(Function(c) If(c = "N"c, image, pages(AscW(c) - AscW("0"c)))), ReadPages(infile))
+    End Sub
+
+    ' A BMP can't be written as a page of the rebuilt TIFF, at index 0 or after it: the editor
+    ' gives its message and ends with infile as it was.
+    <Theory>
+    <InlineData("上書き OK")>
+    <InlineData("＞ 上書き OK")>
+    Public Sub EditorKeepsInfileWhenTheImageCanNotBeWritten(clicks As String)
+        Dim pages = ReadPages(infile)
+        Dim image = IO.Path.Combine(dir, "out put.bmp")
+        WriteBmp(image, ReadPages(outfile)(0))
+
+        Assert.Equal(0, Run({"2", infile, image}, clicks.Split(" "c)))
+
+        Assert.Equal(pages, ReadPages(infile))
     End Sub
 
     <Theory>

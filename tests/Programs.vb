@@ -47,6 +47,11 @@ Public Module Programs
         Loop
     End Sub
 
+    ' Presses keys, by their X names, in the window that has the focus.
+    Public Sub Press(ParamArray keys As String())
+        Xdotool({"key", "--delay", "200"}.Concat(keys).ToArray())
+    End Sub
+
     Private Function Xdotool(ParamArray args As String()) As String
         Dim info = New ProcessStartInfo("xdotool") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
         For Each arg In args

@@ -198,7 +198,7 @@ Public Class fmMain
     ''' </summary>
     Private Sub Page_TextChanged(sender As Object, e As EventArgs) Handles Page.TextChanged
         If Val(Page.Text) > 0 And Val(Page.Text) <= maxpagenum Then
-            pagenum = Page.Text
+            pagenum = Val(Page.Text)
             chgPage()
         End If
     End Sub
@@ -314,7 +314,7 @@ Public Class fmMain
     ''' <summary>
     ''' Rebuilds the multipage TIFF infile with the image in outfile placed at zero-based index
     ''' page. overwritemode 1 replaces that page and 0 inserts before it. Ends the process with exit
-    ''' code 1 when done, or 0 when a page cannot be split out.
+    ''' code 1 when done, or 0 when a page cannot be split out or written.
     ''' </summary>
     Private Sub makeMultipageTiff(ByVal page As Integer, ByVal overwritemode As Integer)
         Dim filebasename As String
@@ -349,6 +349,7 @@ Public Class fmMain
             ImageKit1.File.FileName = infile
             ImageKit1.File.TiffAppend = True
             rtn = ImageKit1.File.SaveFile(savetyp)
+            If (rtn = 0) Then System.Environment.Exit(0)
             System.Environment.Exit(1)
         End If
 
@@ -386,6 +387,7 @@ Public Class fmMain
             rtn = ImageKit1.File.SaveFile(savetyp)
             If (rtn = 0) Then
                 MsgBox("Error 1")
+                System.Environment.Exit(0)
             End If
             If (overwritemode <> 0) Then
                 startpage = 1
@@ -411,6 +413,7 @@ Public Class fmMain
 
                 If (rtn = 0) Then
                     MsgBox("Error 2")
+                    System.Environment.Exit(0)
                 End If
                 Kill(blkfilename)
             Next
@@ -435,6 +438,7 @@ Public Class fmMain
 
                 If (rtn = 0) Then
                     MsgBox("Error 3")
+                    System.Environment.Exit(0)
                 End If
                 Kill(blkfilename)
             Next
@@ -453,6 +457,7 @@ Public Class fmMain
 
             If (rtn = 0) Then
                 MsgBox("Error 4")
+                System.Environment.Exit(0)
             End If
             ' Overwrite deletes and skips the page file at index page. Insert keeps it and places
             ' it after outfile.
@@ -480,6 +485,7 @@ Public Class fmMain
                 rtn = ImageKit1.File.SaveFile(savetyp)
                 If (rtn = 0) Then
                     MsgBox("Error 5")
+                    System.Environment.Exit(0)
                 End If
                 Kill(blkfilename)
             Next
