@@ -17,7 +17,7 @@ Public Class EstiffmgrTests
     End Sub
 
     Private Function Run(args As String(), ParamArray clicks As String()) As Integer
-        Dim program = Start(ExePath("001_ESTIFFMGR", "ESTIFFMGR"), dir, args)
+        Dim program = Start(ExePath("ESTIFFMGR"), dir, args)
         For Each button In clicks
             Click(button)
         Next
@@ -62,7 +62,7 @@ Public Class EstiffmgrTests
     <Fact>
     Public Sub PagePickerSavesThePageTypedInItsBox()
         Dim pages = ReadPages(infile)
-        Dim program = Start(ExePath("001_ESTIFFMGR", "ESTIFFMGR"), dir, "1", infile, outfile)
+        Dim program = Start(ExePath("ESTIFFMGR"), dir, "1", infile, outfile)
 
         ' The page box, named by its first text; a letter typed after the number is passed over.
         Click("1")

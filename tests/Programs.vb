@@ -15,10 +15,10 @@ Public Module Programs
     End Structure
 
     ' bin/<configuration>/net48/<name>.exe of a program, built beside the tests.
-    Public Function ExePath(project As String, name As String) As String
+    Public Function ExePath(name As String) As String
         Dim configuration = New IO.DirectoryInfo(AppContext.BaseDirectory).Parent.Name
         Return IO.Path.GetFullPath(IO.Path.Combine(AppContext.BaseDirectory, "..", "..", "..", "..",
-                                             project, "src", "bin", configuration, "net48", name & ".exe"))
+                                             name, "bin", configuration, "net48", name & ".exe"))
     End Function
 
     ' Starts a program under Mono with a HOME of its own, where Mono keeps its registry.

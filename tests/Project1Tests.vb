@@ -17,7 +17,7 @@ Public Class Project1Tests
         Dim added = ReadPages(apndFile)(0)
         If apndName.EndsWith(".bmp") Then WriteBmp(apndFile, added)
 
-        Assert.Equal(1, ExitCode(Start(ExePath("003_Project1", "Project1"), dir, orgFile, apndFile)))
+        Assert.Equal(1, ExitCode(Start(ExePath("Project1"), dir, orgFile, apndFile)))
 
         Dim after = ReadPages(orgFile)
         Assert.Equal(3, after.Count)
@@ -33,7 +33,7 @@ Public Class Project1Tests
         WriteTiff(orgFile, Compression.CCITTFAX4, 100, 50)
         Dim before = ReadPages(orgFile)
 
-        Assert.Equal(0, ExitCode(Start(ExePath("003_Project1", "Project1"), dir, orgFile, IO.Path.Combine(dir, "apnd.tif"))))
+        Assert.Equal(0, ExitCode(Start(ExePath("Project1"), dir, orgFile, IO.Path.Combine(dir, "apnd.tif"))))
 
         Assert.Equal(before, ReadPages(orgFile))
         IO.Directory.Delete(dir, True)
