@@ -74,16 +74,16 @@ Public Class fmMain
 
             rtn = ImageKit1.File.GetImageFileType
             Select Case (ImageKit1.File.FileType)
-                Case 8
-                    savetyp = 5
-                Case 10
-                    savetyp = 7
-                Case 11
-                    savetyp = 8
-                Case 12
-                    savetyp = 9
+                Case FileTypeConstants.ikFileTypeTIFFNoncompressed
+                    savetyp = SaveFileConstants.ikSaveTIFFNoncompressed
+                Case FileTypeConstants.ikFileTypeTIFFGroup3_1D
+                    savetyp = SaveFileConstants.ikSaveTIFFGroup3_1D
+                Case FileTypeConstants.ikFileTypeTIFFGroup3_2D
+                    savetyp = SaveFileConstants.ikSaveTIFFGroup3_2D
+                Case FileTypeConstants.ikFileTypeTIFFGroup4
+                    savetyp = SaveFileConstants.ikSaveTIFFGroup4
                 Case Else
-                    savetyp = 9
+                    savetyp = SaveFileConstants.ikSaveTIFFGroup4
             End Select
             ' FileName still holds infile, so the converted file is written back over the input.
             rtn = ImageKit1.File.SaveFile(savetyp)
@@ -204,23 +204,23 @@ Public Class fmMain
     End Sub
 
     ''' <summary>
-    ''' Each listed file type maps to its value minus 3 (8 gives 5, 12 gives 9). Any other type
-    ''' falls back to 9.
+    ''' Each listed TIFF file type maps to the save type of the same compression, its value minus 3.
+    ''' Any other type falls back to Group 4.
     ''' </summary>
     Private Function getSaveTyp(ByVal filetyp As Integer) As Integer
         Dim savetyp As Integer
 
         Select Case (filetyp)
-            Case 8
-                savetyp = 5
-            Case 10
-                savetyp = 7
-            Case 11
-                savetyp = 8
-            Case 12
-                savetyp = 9
+            Case FileTypeConstants.ikFileTypeTIFFNoncompressed
+                savetyp = SaveFileConstants.ikSaveTIFFNoncompressed
+            Case FileTypeConstants.ikFileTypeTIFFGroup3_1D
+                savetyp = SaveFileConstants.ikSaveTIFFGroup3_1D
+            Case FileTypeConstants.ikFileTypeTIFFGroup3_2D
+                savetyp = SaveFileConstants.ikSaveTIFFGroup3_2D
+            Case FileTypeConstants.ikFileTypeTIFFGroup4
+                savetyp = SaveFileConstants.ikSaveTIFFGroup4
             Case Else
-                savetyp = 9
+                savetyp = SaveFileConstants.ikSaveTIFFGroup4
         End Select
 
         Return savetyp

@@ -47,19 +47,19 @@ Partial Friend Class Form1
     Private maxpagenum As Short
 
     ''' <summary>
-    ''' Unlisted types fall back to 5, the same as type 8.
+    ''' Unlisted types fall back to no compression, the same as an uncompressed TIFF.
     ''' </summary>
     Private Function getSaveTyp(filetyp As Integer) As Integer
-        If filetyp = 8 Then
-            getSaveTyp = 5
-        ElseIf filetyp = 10 Then
-            getSaveTyp = 7
-        ElseIf filetyp = 11 Then
-            getSaveTyp = 8
-        ElseIf filetyp = 12 Then
-            getSaveTyp = 9
+        If filetyp = ImageKit9Lib.FileTypeConstants.ikFileTypeTIFFNoncompressed Then
+            getSaveTyp = ImageKit9Lib.SaveFileConstants.ikSaveTIFFNoncompressed
+        ElseIf filetyp = ImageKit9Lib.FileTypeConstants.ikFileTypeTIFFGroup3_1D Then
+            getSaveTyp = ImageKit9Lib.SaveFileConstants.ikSaveTIFFGroup3_1D
+        ElseIf filetyp = ImageKit9Lib.FileTypeConstants.ikFileTypeTIFFGroup3_2D Then
+            getSaveTyp = ImageKit9Lib.SaveFileConstants.ikSaveTIFFGroup3_2D
+        ElseIf filetyp = ImageKit9Lib.FileTypeConstants.ikFileTypeTIFFGroup4 Then
+            getSaveTyp = ImageKit9Lib.SaveFileConstants.ikSaveTIFFGroup4
         Else
-            getSaveTyp = 5
+            getSaveTyp = ImageKit9Lib.SaveFileConstants.ikSaveTIFFNoncompressed
         End If
     End Function
 	
