@@ -34,7 +34,7 @@ Public Class fmMain
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim rtn As Integer
         Dim sp As String = " "
         Dim cmd As String = Command()
@@ -47,9 +47,9 @@ Public Class fmMain
 
         infile = ""
         If args(0).StartsWith("0") Then
-            Dim WK As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\SybelixApps\Settings", "AOTOFF", 0)
+            Dim aotoff As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\VB and VBA Program Settings\SybelixApps\Settings", "AOTOFF", 0)
             ' An AOTOFF setting of 1 ends quiet mode before any file is read.
-            If WK <> Nothing And WK = 1 Then End
+            If aotoff <> Nothing And aotoff = 1 Then End
             If args(1).StartsWith("""") And args(1).EndsWith("""") Then
                 infile = args(1).Substring(1, args(1).Length - 2)
             ElseIf args(1).StartsWith("""") And args(1).EndsWith("""") = False Then
