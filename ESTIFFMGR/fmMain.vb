@@ -60,7 +60,7 @@ Public Class fmMain
                 ' and comes back whole. Consecutive spaces produce empty tokens, so they survive
                 ' the rejoin too.
                 Do
-                    infile = infile & args(argc) & New String(sp.ToCharArray())
+                    infile = infile & args(argc) & sp
                     argc += 1
                 Loop Until (args(argc).EndsWith(""""))
                 infile = infile & args(argc)
@@ -96,7 +96,7 @@ Public Class fmMain
             infile = ""
             argc = 1
             Do
-                infile = infile & args(argc) & New String(sp.ToCharArray())
+                infile = infile & args(argc) & sp
                 argc += 1
             Loop Until (args(argc).EndsWith(""""))
             infile = infile & args(argc)
@@ -112,7 +112,7 @@ Public Class fmMain
         ElseIf args(argc).StartsWith("""") And args(argc).EndsWith("""") = False Then
             outfile = ""
             Do
-                outfile = outfile & args(argc) & New String(sp.ToCharArray())
+                outfile = outfile & args(argc) & sp
                 argc += 1
             Loop Until (args(argc).EndsWith(""""))
             outfile = outfile & args(argc)

@@ -86,7 +86,7 @@ Partial Friend Class Form1
             orgFile = ""
             i = 0
             Do
-                orgFile = orgFile & split(i) & New String(delimstr.ToCharArray)
+                orgFile = orgFile & split(i) & delimstr
                 i = i + 1
             Loop Until split(i).EndsWith("""")
             orgFile = orgFile & split(i)
@@ -116,7 +116,7 @@ Partial Friend Class Form1
 
             apndFile = ""
             Do
-                apndFile = apndFile & split(i) & New String(delimstr.ToCharArray)
+                apndFile = apndFile & split(i) & delimstr
                 i = i + 1
             Loop Until split(i).EndsWith("""")
             apndFile = apndFile & split(i)
