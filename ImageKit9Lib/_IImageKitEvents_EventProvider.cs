@@ -53,7 +53,7 @@ namespace ImageKit9Lib
             this.m_ConnectionPointContainer.FindConnectionPoint(ref connectionPointGuid, out tempConnectionPoint);
             // The add methods test only this field to decide whether Init is needed. It must
             // become non-null only here, together with the list allocated on the next line.
-            this.m_ConnectionPoint = (System.Runtime.InteropServices.ComTypes.IConnectionPoint)tempConnectionPoint;
+            this.m_ConnectionPoint = tempConnectionPoint;
             // One list holds the sink helpers for every event type. The remove methods use its
             // Count to tell when the last connection of any kind is gone.
             this.m_aEventSinkHelpers = new System.Collections.ArrayList();
