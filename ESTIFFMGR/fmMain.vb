@@ -73,18 +73,7 @@ Public Class fmMain
             If ImageKit1.ImageKind <> ImageKindConstants.ikRasterImage Then End
 
             rtn = ImageKit1.File.GetImageFileType
-            Select Case (ImageKit1.File.FileType)
-                Case FileTypeConstants.ikFileTypeTIFFNoncompressed
-                    savetyp = SaveFileConstants.ikSaveTIFFNoncompressed
-                Case FileTypeConstants.ikFileTypeTIFFGroup3_1D
-                    savetyp = SaveFileConstants.ikSaveTIFFGroup3_1D
-                Case FileTypeConstants.ikFileTypeTIFFGroup3_2D
-                    savetyp = SaveFileConstants.ikSaveTIFFGroup3_2D
-                Case FileTypeConstants.ikFileTypeTIFFGroup4
-                    savetyp = SaveFileConstants.ikSaveTIFFGroup4
-                Case Else
-                    savetyp = SaveFileConstants.ikSaveTIFFGroup4
-            End Select
+            savetyp = getSaveTyp(ImageKit1.File.FileType)
             ' FileName still holds infile, so the converted file is written back over the input.
             rtn = ImageKit1.File.SaveFile(savetyp)
             End
